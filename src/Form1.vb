@@ -242,6 +242,12 @@ Public Class Form1
             End If
             Thread.Sleep(10)
         End While
+        ' Under Mono, DoEvents swallows the quit message that closing the main form posts, so it
+        ' is posted again, past the closed form, once the loop has ended with the form.
+        If Me.IsDisposed Then
+            My.Application.ApplicationContext.MainForm = Nothing
+            Application.ExitThread()
+        End If
     End Sub
 
 #End Region
