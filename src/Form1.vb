@@ -391,11 +391,11 @@ Public Class Form1
         If My.Settings.First Then
             Me.Hide()
         End If
-        ' Shown does not return while BackLoop runs; the handler stays active until detection
-        ' is turned off.
+        ' BackLoop is started from the message queue, so Shown returns first: Mono raises Shown
+        ' again on every Show until the handler has returned once.
         Me.Opacity = 1
         Mode = True
-        BackLoop()
+        Me.BeginInvoke(New MethodInvoker(AddressOf BackLoop))
     End Sub
 
 #End Region
