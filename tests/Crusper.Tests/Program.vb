@@ -72,6 +72,11 @@ Module Program
                 timer.Start()
                 Crusper.My.MyApplication.Main(args)
                 timer.Dispose()
+                ' The program's default forms die with this thread; disposed here, Mono's
+                ' finalizer never meets them.
+                For Each field In Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    TryCast(field.GetValue(Forms), Form)?.Dispose()
+                Next
             End Sub)
         thread.IsBackground = True
         thread.SetApartmentState(ApartmentState.STA)
