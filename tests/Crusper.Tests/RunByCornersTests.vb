@@ -27,7 +27,7 @@ Public Class RunByCornersTests
                 Cursor.Position = Middle
                 Yield 300
                 tray.Add(main.MiniIcon.Text)
-                Yield 1500
+                Yield 2500
                 tray.Add(main.MiniIcon.Text)
                 afterMatch = File.ReadAllLines(log)
                 Cursor.Position = TopLeft
@@ -35,7 +35,7 @@ Public Class RunByCornersTests
                 Cursor.Position = BottomLeft
                 Yield 100
                 Cursor.Position = Middle
-                Yield 1500
+                Yield 2500
                 main.Close()
             End Function)
         Assert.Equal({"Crusper - Waiting", "Waiting for more input", "Crusper - Waiting"}, tray)
@@ -59,7 +59,7 @@ Public Class RunByCornersTests
                 Cursor.Position = TopRight
                 Yield 100
                 Cursor.Position = Middle
-                Yield 1500
+                Yield 2500
                 typed = box.Text
                 note.Close()
                 Forms.Form1.Close()

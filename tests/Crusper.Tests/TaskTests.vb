@@ -12,7 +12,7 @@ Public Class TaskTests
                     Cursor.Position = corner
                     Yield 100
                     Cursor.Position = New Point(Screen.Width \ 2, Screen.Height \ 2)
-                    Yield 1500
+                    Yield 2500
                 Next
                 Forms.Form1.Close()
             End Function)

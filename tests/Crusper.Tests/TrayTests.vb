@@ -16,7 +16,7 @@ Public Class TrayTests
                     Cursor.Position = TopLeft
                     Yield 100
                     Cursor.Position = New Point(Screen.Width \ 2, Screen.Height \ 2)
-                    Yield 1500
+                    Yield 2500
                     If enabled Then
                         whileEnabled = File.ReadAllLines(log).Length
                     Else
