@@ -291,7 +291,7 @@ Public Class Form1
 
     Private Sub CombinationEnd()
         count = 0
-        If TempScript.Length > 0 Then
+        If Len(TempScript) > 0 Then
             ' Every script whose corner sequence matches runs, in list order, not just the
             ' first one.
             For Each S As Script In Scripts

@@ -26,4 +26,23 @@ Public Class MouseHookTests
         Assert.Equal({"keybd_event: vk=0x5B down", "keybd_event: vk=0x4D down", "keybd_event: vk=0x5B up"}, File.ReadAllLines(log))
     End Sub
 
+    <Fact>
+    Public Sub MiddleClicksWhileADialogIsOpenLeaveTheProgramRunning()
+        SetUp()
+        Dim dialogOpen As Boolean
+        Run(Iterator Function()
+                Click(Forms.Form1.Button3)
+                Yield 300
+                Process.Start("xdotool", "click 2").WaitForExit()
+                Yield 300
+                Process.Start("xdotool", "click 2").WaitForExit()
+                Yield 300
+                dialogOpen = Forms.Settings.Visible
+                Forms.Settings.Cancel_Button.PerformClick()
+                Yield 300
+                Forms.Form1.Close()
+            End Function)
+        Assert.True(dialogOpen)
+    End Sub
+
 End Class

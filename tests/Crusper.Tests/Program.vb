@@ -45,10 +45,13 @@ Module Program
         Cursor.Position = New Point(Screen.Width \ 2, Screen.Height \ 3)
     End Sub
 
-    ''' <summary>Runs the program with the script; fails with the script's own exception, or when
-    ''' the program has not ended within the time.</summary>
+    ''' <summary>Runs the program with the script; fails with the script's own exception, with one
+    ''' that the program leaves unhandled (the test host lets it live on), or when the program has
+    ''' not ended within the time.</summary>
     Public Sub Run(ByVal script As Func(Of IEnumerable(Of Integer)), ByVal ParamArray args() As String)
         Dim failure As Exception = Nothing
+        Dim unhandled As UnhandledExceptionEventHandler = Sub(sender, e) failure = If(failure, CType(e.ExceptionObject, Exception))
+        AddHandler AppDomain.CurrentDomain.UnhandledException, unhandled
         Dim thread As New Thread(
             Sub()
                 Dim timer As New Windows.Forms.Timer With {.Interval = 300}
@@ -82,6 +85,7 @@ Module Program
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
         If Not thread.Join(60000) Then failure = If(failure, New TimeoutException("Crusper did not end."))
+        RemoveHandler AppDomain.CurrentDomain.UnhandledException, unhandled
         If failure IsNot Nothing Then Throw New Exception("The run failed.", failure)
     End Sub
 
