@@ -1,10 +1,10 @@
 Imports System.Windows.Forms
 Public Class CalibrationDialog
     ''' <summary>
-    ''' Shared, so the sequence outlives a single dialog instance; nothing in this class ever resets
-    ''' it to 0.
+    ''' Shared, so the sequence outlives a single dialog instance; nothing in this class ever clears
+    ''' it.
     ''' </summary>
-    Public Shared List As Integer
+    Public Shared List As String
 
     ''' <summary>
     ''' CheckedChanged fires on uncheck as well, so the digit is appended only when the button
@@ -12,9 +12,9 @@ Public Class CalibrationDialog
     ''' </summary>
     Private Sub TL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TL.CheckedChanged
         If TL.Checked Then
-            ' The Integer and the digit are joined as text, then converted back to Integer.
-            ' Starting from 0, top left then bottom left gives "01" = 1, then "13" = 13. The
-            ' digits are top left 1, top right 2, bottom left 3, bottom right 4.
+            ' The digit is appended to the text, so the sequence can grow to any length: from
+            ' empty, top left then bottom left gives "1", then "13". The digits are top left 1,
+            ' top right 2, bottom left 3, bottom right 4.
             List = List & 1
         End If
     End Sub
@@ -86,9 +86,8 @@ Public Class CalibrationDialog
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         If Len(Me.SDescription.Text) > 0 And Len(Me.SName.Text) <> 0 Then
-            ' Digits run from 1 to 4 and the value starts at 0, so any recorded corner makes it
-            ' positive.
-            If List > 0 Then
+            ' The sequence starts empty, so any recorded corner makes it non-empty.
+            If Len(List) > 0 Then
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             Else

@@ -419,7 +419,7 @@ Public Class Form1
             S.Task.TaskParameter = Dialog1.TaskPar
             ' Resets the calibration sequence so the new script does not inherit the previous
             ' one's corners.
-            CalibrationDialog.List = 0
+            CalibrationDialog.List = Nothing
             CalibrationDialog.SDescription.Clear()
             CalibrationDialog.SName.Clear()
             Select Case S.Task.TaskNo

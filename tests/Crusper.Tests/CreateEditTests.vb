@@ -58,15 +58,17 @@ Public Class CreateEditTests
                 Yield 300
                 typed = File.ReadAllText(ScriptsFile)
 
-                ' A task without a parameter, its corners clicked with Automatic Click off.
+                ' A task without a parameter, ten corners clicked with Automatic Click off.
                 Click(main.Button1)
                 Yield 300
                 tasks.Desktop.Checked = True
                 Click(tasks.OK_Button)
                 Yield 500
                 calibration.CheckBox1.Checked = False
-                calibration.BL.PerformClick()
-                calibration.TL.PerformClick()
+                For i = 1 To 5
+                    calibration.BL.PerformClick()
+                    calibration.TL.PerformClick()
+                Next
                 byClicks = calibration.SName.Text & "|" & calibration.SDescription.Text & "|" & Crusper.CalibrationDialog.List
                 calibration.OK.PerformClick()
                 Yield 300
@@ -75,8 +77,8 @@ Public Class CreateEditTests
         Assert.Equal({"Please add scripts first.", "Please pick a task first", "Cannot continue", "Please fill the Script Name and Script Description boxes."}, seen)
         Assert.Equal("Type hello|Type this phrase.", proposed)
         Assert.Equal("Say hello" & vbTab & "Type this phrase." & vbCrLf & "4|hello" & vbTab & "142" & vbCrLf, typed)
-        Assert.Equal("Go to desktop|Go to desktop immediately.|31", byClicks)
-        Assert.Matches("Go to desktop\tGo to desktop immediately.\r\n3\|[^\t]*\t31\r\n$", File.ReadAllText(ScriptsFile))
+        Assert.Equal("Go to desktop|Go to desktop immediately.|3131313131", byClicks)
+        Assert.Matches("Go to desktop\tGo to desktop immediately.\r\n3\|[^\t]*\t3131313131\r\n$", File.ReadAllText(ScriptsFile))
     End Sub
 
     <Fact>
