@@ -113,8 +113,8 @@ Public Class Dialog1
 
     Private Sub Logoff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Logoff.CheckedChanged
         If Logoff.Checked Then
-            ' -l logs off the current user.
-            TaskPar = "shutdown -l -f -t 3"
+            ' -l logs off the current user at once; shutdown.exe refuses -t with -l.
+            TaskPar = "shutdown -l -f"
         End If
     End Sub
 

@@ -39,7 +39,7 @@ Public Class TaskTests
         Dim log = RunByCorners(scripts, TopLeft, TopRight, BottomLeft, BottomRight)
         Assert.Equal({"shutdown: would restart forced after 10 seconds with the message ""Crusper has been told (by one of your combinations) to perform a Restart operation , Windows will now shutdown.""",
                       "shutdown: would shut down forced after 10 seconds with the message ""Crusper has been told (by one of your combinations) to perform a Shutdown operation , Windows will now shutdown.""",
-                      "shutdown: would log off forced after 3 seconds",
+                      "shutdown: would log off forced",
                       "shutdown: the pending shutdown is aborted"}, log)
     End Sub
 
