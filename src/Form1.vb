@@ -114,8 +114,7 @@ Public Class Form1
         For Each S As Script In Scripts
             ' Each script is written as two lines: "name<TAB>description", then
             ' "TaskNo|TaskParameter<TAB>Content". LoadScripts splits on these separators, so
-            ' the name, description and parameter must contain no tab or line break, and the
-            ' parameter no "|".
+            ' the name, description and parameter must contain no tab or line break.
             text &= S.ScriptName & Chr(9) & S.ScriptDescription & vbCrLf & S.Task.TaskNo & "|" & S.Task.TaskParameter & Chr(9) & S.Content & vbCrLf
         Next
         Try
@@ -138,27 +137,30 @@ Public Class Form1
         Dim FILE_NAME As String = Fromwhere
         Dim Tmsng As New Script
         Dim LoadMyScripts As StreamReader = File.OpenText(FILE_NAME)
-        Dim input As String = LoadMyScripts.ReadLine()
-        Do
-            Tmsng = New Script
-            Dim splitted As String() = Split(input, Chr(9))
-            Tmsng.ScriptName = splitted(0)
-            Tmsng.ScriptDescription = splitted(1)
-            input = LoadMyScripts.ReadLine()
-            splitted = Split(input, Chr(9))
-            Dim SS As String() = Split(splitted(0), "|")
-            Tmsng.Task.TaskNo = SS(0)
-            Tmsng.Task.TaskParameter = SS(1)
-            Tmsng.Content = splitted(1)
-            Scripts.Add(Tmsng)
-            Tmsng = Nothing
-            splitted = Nothing
-            SS = Nothing
-            input = LoadMyScripts.ReadLine()
-        Loop Until input = Nothing
-
-
-        LoadMyScripts.Close()
+        Try
+            Dim input As String = LoadMyScripts.ReadLine()
+            ' An empty file holds no script, so the end is tested before the first record.
+            Do Until input = Nothing
+                Tmsng = New Script
+                Dim splitted As String() = Split(input, Chr(9))
+                Tmsng.ScriptName = splitted(0)
+                Tmsng.ScriptDescription = splitted(1)
+                input = LoadMyScripts.ReadLine()
+                splitted = Split(input, Chr(9))
+                ' Only the first "|" separates, so the parameter keeps any "|" of its own.
+                Dim SS As String() = Split(splitted(0), "|", 2)
+                Tmsng.Task.TaskNo = SS(0)
+                Tmsng.Task.TaskParameter = SS(1)
+                Tmsng.Content = splitted(1)
+                Scripts.Add(Tmsng)
+                Tmsng = Nothing
+                splitted = Nothing
+                SS = Nothing
+                input = LoadMyScripts.ReadLine()
+            Loop
+        Finally
+            LoadMyScripts.Close()
+        End Try
 
     End Sub
 

@@ -19,6 +19,15 @@ Public Class StartTests
                 Forms.Form1.Close()
             End Function, "-minimize")
         Assert.False(minimizedShown)
+
+        ' An empty file, as a cancelled first calibration leaves it, starts with no scripts.
+        File.WriteAllText(ScriptsFile, "")
+        Dim countFromEmpty As Integer = -1
+        Run(Iterator Function()
+                countFromEmpty = Forms.Form1.Scripts.Count
+                Forms.Form1.Close()
+            End Function)
+        Assert.Equal(0, countFromEmpty)
     End Sub
 
 End Class
