@@ -316,6 +316,7 @@ Public Class Form1
     Public Sub MinimizeAll()
         keybd_event(VK_LWIN, 0, 0, IntPtr.Zero)
         keybd_event(&H4D, 0, 0, IntPtr.Zero)
+        keybd_event(&H4D, 0, KEYEVENTF_KEYUP, IntPtr.Zero)
         keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, IntPtr.Zero)
     End Sub
 

@@ -23,7 +23,7 @@ Public Class MouseHookTests
             End Function)
         Environment.SetEnvironmentVariable("STUBS_LOG", Nothing)
         Assert.Equal("", beforeClick)
-        Assert.Equal({"keybd_event: vk=0x5B down", "keybd_event: vk=0x4D down", "keybd_event: vk=0x5B up"}, File.ReadAllLines(log))
+        Assert.Equal({"keybd_event: vk=0x5B down", "keybd_event: vk=0x4D down", "keybd_event: vk=0x4D up", "keybd_event: vk=0x5B up"}, File.ReadAllLines(log))
     End Sub
 
     <Fact>

@@ -43,7 +43,7 @@ Public Class TrayTests
         Environment.SetEnvironmentVariable("STUBS_LOG", Nothing)
         Assert.Equal("Crusper - Disabled|Enable Crusper", disabled)
         Assert.Equal(0, whileDisabled)
-        Assert.Equal(3, whileEnabled)
+        Assert.Equal(4, whileEnabled)
         Assert.Equal({False, True, True}, shown)
     End Sub
 
