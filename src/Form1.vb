@@ -615,7 +615,9 @@ Public Class Form1
                 Try
                     ' The Run value includes -minimize so that Crusper starts hidden with
                     ' Windows.
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).SetValue("Crusper", Application.ExecutablePath & " -minimize")
+                    Using RunKey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                        RunKey.SetValue("Crusper", Application.ExecutablePath & " -minimize")
+                    End Using
                 Catch ex As Exception
                     MsgBox("An error while trying to make Crusper load with your system: " & ex.Message, MsgBoxStyle.Exclamation, "Error!")
                 End Try
@@ -623,7 +625,9 @@ Public Class Form1
                 Try
                     ' A missing value or key throws here, and that error is ignored on
                     ' purpose.
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue("Crusper")
+                    Using RunKey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                        RunKey.DeleteValue("Crusper")
+                    End Using
                 Catch ex As Exception
                 End Try
             End If
