@@ -41,9 +41,9 @@ Public Class Dialog2
         ' so this check must stay ahead of it.
         If ListView1.SelectedIndices.Count > 0 Then
             Do
-                ' The item's Text is its first column, the script name, so the script is deleted
-                ' before its row goes.
-                Form1.DeleteScriptByName(ListView1.Items.Item(ListView1.SelectedIndices(0)).Text)
+                ' The rows stand in the order of Form1's list, so the row's index names its script
+                ' even where two scripts share a name; the script is deleted before its row goes.
+                Form1.Scripts.RemoveAt(ListView1.SelectedIndices(0))
                 ' Removing the row also drops it from the selection, so each pass takes the next
                 ' selected item and the loop ends when none remain.
                 ListView1.Items.Remove(ListView1.SelectedItems(0))

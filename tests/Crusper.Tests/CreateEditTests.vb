@@ -85,7 +85,8 @@ Public Class CreateEditTests
     Public Sub EditListsDeletesAndCancelsWithItsRefusal()
         SetUp()
         File.WriteAllText(ScriptsFile, "Home" & vbTab & "Desktop" & vbCrLf & "3|" & vbTab & "14" & vbCrLf &
-                                       "Site" & vbTab & "Open it" & vbCrLf & "9|http://example.org" & vbTab & "23" & vbCrLf)
+                                       "Site" & vbTab & "Open it" & vbCrLf & "9|http://example.org" & vbTab & "23" & vbCrLf &
+                                       "Home" & vbTab & "Desktop" & vbCrLf & "3|" & vbTab & "41" & vbCrLf)
         Dim seen As New List(Of String), rows As String = Nothing, afterDelete As Integer, afterCancel As String = Nothing
         Run(Iterator Function()
                 Dim main = Forms.Form1, edit = Forms.Dialog2
@@ -104,16 +105,18 @@ Public Class CreateEditTests
 
                 Click(main.Button2)
                 Yield 500
+                ' The selected "Home" goes, not the first script of that name.
                 edit.ListView1.Items(1).Selected = True
+                edit.ListView1.Items(2).Selected = True
                 edit.DeleteButt.PerformClick()
                 edit.OK_Button.PerformClick()
                 Yield 300
                 main.Close()
             End Function)
-        Assert.Equal("Home|Desktop|Top Left, Bottom Right;Site|Open it|Top Right, Bottom Left", rows)
+        Assert.Equal("Home|Desktop|Top Left, Bottom Right;Site|Open it|Top Right, Bottom Left;Home|Desktop|Bottom Right, Top Left", rows)
         Assert.Equal({"Please select a script first."}, seen)
-        Assert.Equal(1, afterDelete)
-        Assert.Equal("Home,Site", afterCancel)
+        Assert.Equal(2, afterDelete)
+        Assert.Equal("Home,Site,Home", afterCancel)
         Assert.Equal("Home" & vbTab & "Desktop" & vbCrLf & "3|" & vbTab & "14" & vbCrLf, File.ReadAllText(ScriptsFile))
     End Sub
 
