@@ -115,7 +115,7 @@ Public Class Form1
             ' Each script is written as two lines: "name<TAB>description", then
             ' "TaskNo|TaskParameter<TAB>Content". LoadScripts splits on these separators, so
             ' the name, description and parameter must contain no tab or line break.
-            text &= S.ScriptName & Chr(9) & S.ScriptDescription & vbCrLf & S.Task.TaskNo & "|" & S.Task.TaskParameter & Chr(9) & S.Content & vbCrLf
+            text &= S.ScriptName & vbTab & S.ScriptDescription & vbCrLf & S.Task.TaskNo & "|" & S.Task.TaskParameter & vbTab & S.Content & vbCrLf
         Next
         Try
             File.WriteAllText(where, text)
@@ -134,28 +134,27 @@ Public Class Form1
     ''' task line.
     ''' </summary>
     Private Sub LoadScripts(ByVal Fromwhere As String)
-        Dim FILE_NAME As String = Fromwhere
-        Dim Tmsng As New Script
-        Dim LoadMyScripts As StreamReader = File.OpenText(FILE_NAME)
+        Dim LoadedScript As New Script
+        Dim LoadMyScripts As StreamReader = File.OpenText(Fromwhere)
         Try
             Dim input As String = LoadMyScripts.ReadLine()
             ' An empty file holds no script, so the end is tested before the first record.
             Do Until input = Nothing
-                Tmsng = New Script
-                Dim splitted As String() = Split(input, Chr(9))
-                Tmsng.ScriptName = splitted(0)
-                Tmsng.ScriptDescription = splitted(1)
+                LoadedScript = New Script
+                Dim splitted As String() = Split(input, vbTab)
+                LoadedScript.ScriptName = splitted(0)
+                LoadedScript.ScriptDescription = splitted(1)
                 input = LoadMyScripts.ReadLine()
-                splitted = Split(input, Chr(9))
+                splitted = Split(input, vbTab)
                 ' Only the first "|" separates, so the parameter keeps any "|" of its own.
-                Dim SS As String() = Split(splitted(0), "|", 2)
-                Tmsng.Task.TaskNo = SS(0)
-                Tmsng.Task.TaskParameter = SS(1)
-                Tmsng.Content = splitted(1)
-                Scripts.Add(Tmsng)
-                Tmsng = Nothing
+                Dim TaskParts As String() = Split(splitted(0), "|", 2)
+                LoadedScript.Task.TaskNo = TaskParts(0)
+                LoadedScript.Task.TaskParameter = TaskParts(1)
+                LoadedScript.Content = splitted(1)
+                Scripts.Add(LoadedScript)
+                LoadedScript = Nothing
                 splitted = Nothing
-                SS = Nothing
+                TaskParts = Nothing
                 input = LoadMyScripts.ReadLine()
             Loop
         Finally
