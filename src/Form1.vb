@@ -415,8 +415,7 @@ Public Class Form1
         Dialog1.Phrase.Checked = False
         Dialog1.Folder.Checked = False
         Dialog1.Website.Checked = False
-        Dim result = Dialog1.ShowDialog
-        If result = Windows.Forms.DialogResult.OK Then
+        If Dialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             S.Task.TaskNo = TaskNumber()
             S.Task.TaskParameter = Dialog1.TaskPar
             ' Resets the calibration sequence so the new script does not inherit the previous
