@@ -548,31 +548,29 @@ Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If Scripts.Count > 0 Then
-            Dim Tmsng As Script
             Dialog2.ListView1.Items.Clear()
             For Each S As Script In Scripts
-                Tmsng = S
-                Dim str As ListViewItem = Dialog2.ListView1.Items.Add(Tmsng.ScriptName)
+                Dim Row As ListViewItem = Dialog2.ListView1.Items.Add(S.ScriptName)
 
-                str.SubItems.Add(Tmsng.ScriptDescription)
-                Dim Dooa As String = Nothing
-                For i = 1 To Tmsng.Content.Length
-                    Dim number As String = Mid(Tmsng.Content, i, 1)
-                    If number = CStr(1) Then
-                        Dooa &= "Top Left"
-                    ElseIf number = CStr(2) Then
-                        Dooa &= "Top Right"
-                    ElseIf number = CStr(3) Then
-                        Dooa &= "Bottom Left"
-                    ElseIf number = CStr(4) Then
-                        Dooa &= "Bottom Right"
+                Row.SubItems.Add(S.ScriptDescription)
+                Dim Corners As String = Nothing
+                For i = 1 To S.Content.Length
+                    Dim number As String = Mid(S.Content, i, 1)
+                    If number = "1" Then
+                        Corners &= "Top Left"
+                    ElseIf number = "2" Then
+                        Corners &= "Top Right"
+                    ElseIf number = "3" Then
+                        Corners &= "Bottom Left"
+                    ElseIf number = "4" Then
+                        Corners &= "Bottom Right"
                     End If
-                    If i < Tmsng.Content.Length Then
-                        Dooa &= ", "
+                    If i < S.Content.Length Then
+                        Corners &= ", "
                     End If
                 Next
-                str.SubItems.Add(Dooa)
-                Dooa = Nothing
+                Row.SubItems.Add(Corners)
+                Corners = Nothing
             Next
 
             ' Cancel discards any changes made in Dialog2 by reloading the list from the file.
