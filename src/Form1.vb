@@ -325,13 +325,13 @@ Public Class Form1
 
     ''' <summary>
     ''' Task codes 5 to 8 have no case of their own. They fall to Case Else, which runs Par
-    ''' minimized (Shell style 2), while code 0 uses style 1.
+    ''' minimized, while code 0 runs it in a normal window.
     ''' </summary>
     Private Sub PerformTask(ByVal TaskNo As Integer, ByVal Par As String)
         Select Case TaskNo
             Case 0 'Program
                 Try
-                    Shell(Par, 1)
+                    Shell(Par, AppWinStyle.NormalFocus)
                 Catch ex As Exception
                     MsgBox("An Error has occurred: " & ex.Message, MsgBoxStyle.Exclamation, "Error!")
                 End Try
@@ -357,7 +357,7 @@ Public Class Form1
                 Help.ShowHelp(Me, Par)
             Case Else
                 Try
-                    Shell(Par, 2)
+                    Shell(Par, AppWinStyle.MinimizedFocus)
                 Catch ex As Exception
                     MsgBox("An Error has occurred: " & ex.Message, MsgBoxStyle.Exclamation, "Error!")
                 End Try
