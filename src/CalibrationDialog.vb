@@ -49,9 +49,8 @@ Public Class CalibrationDialog
     End Sub
 
     Private Sub TL_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TL.MouseMove
-        ' CheckState 1 is Checked. With automatic click on, hovering selects the corner without a
-        ' click.
-        If Me.CheckBox1.CheckState = 1 Then TL.Checked = True
+        ' With automatic click on, hovering selects the corner without a click.
+        If Me.CheckBox1.CheckState = CheckState.Checked Then TL.Checked = True
     End Sub
 
     Private Sub TR_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TR.MouseLeave
@@ -61,7 +60,7 @@ Public Class CalibrationDialog
     End Sub
 
     Private Sub TR_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TR.MouseMove
-        If Me.CheckBox1.CheckState = 1 Then TR.Checked = True
+        If Me.CheckBox1.CheckState = CheckState.Checked Then TR.Checked = True
     End Sub
 
     Private Sub BL_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BL.MouseLeave
@@ -71,7 +70,7 @@ Public Class CalibrationDialog
     End Sub
 
     Private Sub BL_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BL.MouseMove
-        If Me.CheckBox1.CheckState = 1 Then BL.Checked = True
+        If Me.CheckBox1.CheckState = CheckState.Checked Then BL.Checked = True
     End Sub
 
     Private Sub BR_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BR.MouseLeave
@@ -81,7 +80,7 @@ Public Class CalibrationDialog
     End Sub
 
     Private Sub BR_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BR.MouseMove
-        If Me.CheckBox1.CheckState = 1 Then BR.Checked = True
+        If Me.CheckBox1.CheckState = CheckState.Checked Then BR.Checked = True
     End Sub
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
