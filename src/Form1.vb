@@ -310,12 +310,12 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Sends Win+M (&amp;H4D is the M key), which minimizes all windows.
+    ''' Sends Win+M, which minimizes all windows.
     ''' </summary>
     Public Sub MinimizeAll()
         keybd_event(VK_LWIN, 0, 0, IntPtr.Zero)
-        keybd_event(&H4D, 0, 0, IntPtr.Zero)
-        keybd_event(&H4D, 0, KEYEVENTF_KEYUP, IntPtr.Zero)
+        keybd_event(Keys.M, 0, 0, IntPtr.Zero)
+        keybd_event(Keys.M, 0, KEYEVENTF_KEYUP, IntPtr.Zero)
         keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, IntPtr.Zero)
     End Sub
 
